@@ -1,0 +1,67 @@
+Public Class Form_LPMain
+
+    Private mNameList As New List_Class
+    Private mLPList As New List_Class
+    Private mYearList As New List_Class
+    Private PersonEngine As New Engine
+    Private LPEngine As New Class_LP
+
+    Public Sub New()
+        InitializeComponent()
+        ' Retrieve Years is wired at runtime to Button_Compute_Click, a different handler from
+        ' Button_Compute_Click_1.
+        AddHandler Button_RetrieveYears.Click, AddressOf Button_Compute_Click
+    End Sub
+
+    Private Sub Form_LPMain_Load(ByVal sender As System.Object, _
+            ByVal e As System.EventArgs) Handles Me.Load
+        NameList_Read(mNameList, List_NameList)
+        ' Period, year and Compute controls start hidden. They are hidden again whenever another
+        ' person is selected.
+        SetVisiblityofDialogs(False)
+    End Sub
+
+    Private Sub SetVisiblityofDialogs(ByVal TrueFalse As Boolean)
+        Label1.Visible = TrueFalse
+        Label2.Visible = TrueFalse
+        List_LuckPeriod.Visible = TrueFalse
+        List_YearPeriod.Visible = TrueFalse
+        Button_Compute.Visible = TrueFalse
+        ' Forces an immediate repaint of the button.
+        Button_Compute.Update()
+    End Sub
+
+    Private Sub List_LuckPeriod_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles List_LuckPeriod.SelectedIndexChanged
+        Dim i As Integer
+
+        ' Year rows are 1-based, so the list index is offset by one. An empty period leaves the
+        ' previous years shown.
+        If mYearList.GetArrayCount(List_LuckPeriod.SelectedIndex + 1) = 0 Then Exit Sub
+
+        List_YearPeriod.Items.Clear()
+        For i = 1 To mYearList.GetArrayCount(List_LuckPeriod.SelectedIndex + 1)
+            List_YearPeriod.Items.Add(mYearList(List_LuckPeriod.SelectedIndex + 1, i))
+        Next
+    End Sub
+
+    Private Sub Button_Compute_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button_Compute.Click
+        ' Needs both a period and a year selected. The year text is converted with CDbl, so it
+        ' must be numeric.
+        LPEngine.Compute_Luck_YearlyLuck(PersonEngine, _
+                                        PersonEngine.Get_LuckPillar_Parameter(List_LuckPeriod.SelectedIndex + 1, Class_Enum.eLuckPillarParameterType.Heavenly), _
+                                        PersonEngine.Get_LuckPillar_Parameter(List_LuckPeriod.SelectedIndex + 1, Class_Enum.eLuckPillarParameterType.Earthly), _
+                                        CDbl(List_YearPeriod.Items(List_YearPeriod.SelectedIndex)))
+        Form_Results.TextBox_Summary.Text = LPEngine.GetResult_LuckPillarAnalysis()
+        ' Tells the results form that it was opened from e02_Main.
+        Form_Results.mCalledfromModule = Form_Calendar.eDialogCalled.e02_Main
+        Form_Results.ShowDialog()
+    End Sub
+
+    Private Sub List_NameList_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles List_NameList.SelectedIndexChanged
+        SetVisiblityofDialogs(False)
+    End Sub
+
+    Private Sub MenuItem3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuItem3.Click
+        Me.Close()
+    End Sub
+End Class
