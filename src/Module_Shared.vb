@@ -413,7 +413,7 @@ Module Module_Shared
             tempdatestr = DateAdd("d", 1, tempdatestr)
         Loop
         tempdatestr = DateAdd("d", -1, tempdatestr)
-        result = Day(tempdatestr)
+        result = Microsoft.VisualBasic.Day(tempdatestr)
         getLastday = result
     End Function
 
@@ -964,6 +964,70 @@ Module Module_Shared
     End Sub
 
     ''' <summary>
+    ''' Reads the name file, one record "[name] DOB TOB gender" a line, into columns 1 (the whole
+    ''' record), 2 (name), 3 (DOB), 4 (TOB) and 5 (gender index), and lists the names. False when
+    ''' there is no file or no record in it.
+    ''' </summary>
+    Public Function NameList_Read(ByVal mNameList As List_Class, ByVal List_NameList As ListBox) As Boolean
+        Dim Record As String
+        Dim Fields() As String
+
+        mNameList.Re_Initialize()
+        List_NameList.Items.Clear()
+        If Not System.IO.File.Exists(PPC_NAMELIST_PATHNAME) Then Return False
+
+        For Each Record In System.IO.File.ReadAllLines(PPC_NAMELIST_PATHNAME)
+            Record = Trim(Record)
+            If InStr(Record, "[") = 1 And InStr(Record, "] ") > 0 Then
+                Fields = Split(Trim(Mid(Record, InStr(Record, "] ") + 2)), " ")
+                If Fields.Length = 3 Then
+                    mNameList.AddArrayItem(1, Record)
+                    mNameList.AddArrayItem(2, Mid(Record, 2, InStr(Record, "] ") - 2))
+                    mNameList.AddArrayItem(3, Fields(0))
+                    mNameList.AddArrayItem(4, Fields(1))
+                    mNameList.AddArrayItem(5, Fields(2))
+                    List_NameList.Items.Add(mNameList(2, mNameList.GetArrayCount(2)))
+                End If
+            End If
+        Next
+
+        Return mNameList.GetArrayCount(1) > 0
+    End Function
+
+    ''' <summary>
+    ''' Puts the name of the day's person, which NameList_Add keeps as "[name] ", into column 1,
+    ''' item 1. Nothing is added when there is no such file or name.
+    ''' </summary>
+    Public Sub TodayList_Read(ByVal mTodayList As List_Class)
+        Dim Record As String
+
+        mTodayList.Re_Initialize()
+        If Not System.IO.File.Exists(PPC_TODAY_PATHNAME) Then Exit Sub
+
+        For Each Record In System.IO.File.ReadAllLines(PPC_TODAY_PATHNAME)
+            Record = Trim(Record)
+            If InStr(Record, "[") = 1 And InStr(Record, "]") > 0 Then
+                mTodayList.AddArrayItem(1, Mid(Record, 2, InStr(Record, "]") - 2))
+                Exit Sub
+            End If
+        Next
+    End Sub
+
+    ''' <summary>
+    ''' Splits the inline text of Basic_DateCheckClash_Class, dates "M/D/YYYY" joined by ";", into
+    ''' column 1.
+    ''' </summary>
+    Public Function reFormat_to_List(ByVal InlineText As String) As List_Class
+        Dim Result As New List_Class
+        Dim DateText As String
+
+        For Each DateText In Split(InlineText, ";")
+            If DateText <> "" Then Result.AddArrayItem(1, DateText)
+        Next
+        Return Result
+    End Function
+
+    ''' <summary>
     ''' Selects the matching item, ignoring case. If several items match, the last one stays
     ''' selected. If none match, the selection is left unchanged.
     ''' </summary>
@@ -1340,10 +1404,13 @@ Module Module_Shared
         ' searches for a monthB of 0.
         If mod10kcal.ReadRecord(StartDate, i) = True Then
             mthA = i.monthB + Fwdcycle
-            ' Stepping back from month 1 gives 0. That is mapped to 12 so it can match a record's
-            ' monthB.
+            ' Stepping back from month 1 gives 0 and forward from month 12 gives 13. They are
+            ' mapped to 12 and 1 so they can match a record's monthB.
             If mthA = 0 Then
                 mthA = 12
+            End If
+            If mthA = 13 Then
+                mthA = 1
             End If
         End If
 
@@ -1479,6 +1546,27 @@ Module Module_Shared
         tempList = Get_HiddenStem(HybridEngine.Element(ElementNumber))
         Return CInt(tempList(1, HiddenElementNumber))
 
+    End Function
+
+    ''' <summary>
+    ''' The hidden stems of a branch, main stem first, as items 1 to 3 of column 1; "-1" fills the
+    ''' slots of a branch that holds fewer, and all three for a number outside 1 to 12.
+    ''' </summary>
+    Public Function Get_HiddenStem(ByVal Branch As Integer) As List_Class
+        Dim HiddenStems() As String = {"", "10", "6 10 8", "1 3 5", "2", "5 2 10", "3 5 7", "4 6", "6 4 2", "7 9 5", "8", "5 8 4", "9 1"}
+        Dim Stems() As String = {}
+        Dim result As New List_Class
+        Dim i As Integer
+
+        If Branch >= 1 And Branch <= 12 Then Stems = Split(HiddenStems(Branch), " ")
+        For i = 0 To 2
+            If i < Stems.Length Then
+                result.AddArrayItem(1, Stems(i))
+            Else
+                result.AddArrayItem(1, "-1")
+            End If
+        Next
+        Return result
     End Function
 
     ''' <summary>
