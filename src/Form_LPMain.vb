@@ -44,6 +44,42 @@ Public Class Form_LPMain
         Next
     End Sub
 
+    ''' <summary>
+    ''' Retrieve Years: the chosen person's luck periods, with their ages and characters, and the
+    ''' ten years each covers in row period of mYearList.
+    ''' </summary>
+    Private Sub Button_Compute_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+        Dim iNameIndex As Integer
+        Dim iSex As Integer
+        Dim Period, i As Integer
+        Dim Age, BirthYear As Integer
+
+        iNameIndex = Namelist_GetCorrespondingIndex_from_mList(mNameList, List_NameList.Text)
+        If iNameIndex = -1 Then Exit Sub
+        If mNameList(5, iNameIndex) = 0 Then
+            iSex = +1
+        Else
+            iSex = -1
+        End If
+        PersonEngine.Init(mNameList(2, iNameIndex), mNameList(3, iNameIndex), mNameList(4, iNameIndex), iSex)
+        PersonEngine.compute()
+
+        BirthYear = getDateComponent(mNameList(3, iNameIndex), Class_Enum.eDateComponent.eYear)
+        List_LuckPeriod.Items.Clear()
+        List_YearPeriod.Items.Clear()
+        mYearList.Re_Initialize()
+        For Period = 1 To PersonEngine.Get_LuckPillar_Parameter(0, Class_Enum.eLuckPillarParameterType.MaxCount)
+            Age = Int(PersonEngine.Get_LuckPillar_Parameter(0, Class_Enum.eLuckPillarParameterType.StartingAge)) + 10 * (Period - 1)
+            List_LuckPeriod.Items.Add(Age & " " & _
+                ConvertHEtoChinese(PersonEngine.Get_LuckPillar_Parameter(Period, Class_Enum.eLuckPillarParameterType.Heavenly), Class_Enum.ePillarBranchType.Heavenly) & _
+                ConvertHEtoChinese(PersonEngine.Get_LuckPillar_Parameter(Period, Class_Enum.eLuckPillarParameterType.Earthly), Class_Enum.ePillarBranchType.Earthly))
+            For i = 0 To 9
+                mYearList.AddArrayItem(Period, CStr(BirthYear + Age + i))
+            Next
+        Next
+        SetVisiblityofDialogs(True)
+    End Sub
+
     Private Sub Button_Compute_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button_Compute.Click
         ' Needs both a period and a year selected. The year text is converted with CDbl, so it
         ' must be numeric.
