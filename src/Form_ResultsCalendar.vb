@@ -12,11 +12,20 @@ Public Class Form_ResultsCalendar
         Me.Close()
     End Sub
 
+    ''' <summary>
+    ''' Shows the days bold, also when the form was loaded before.
+    ''' </summary>
+    Public Sub FillBoldDates(ByVal Results As List_Class)
+        LocalResults = Results
+        Form_ResultsCalendar_Load(Me, EventArgs.Empty)
+    End Sub
+
     Private Sub Form_ResultsCalendar_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Dim x As Double
         Dim Y As Double
         Dim mon As Double
         Dim day As Double
+        Dim BoldDates As New List(Of DateTime)
 
         ' Dates are read from row 1 of LocalResults, indexed from 1 up to its count.
         For x = 1 To LocalResults.GetArrayCount(1)
@@ -24,8 +33,9 @@ Public Class Form_ResultsCalendar
             mon = getDateComponent(LocalResults(1, x), Class_Enum.eDateComponent.eMonth)
             day = getDateComponent(LocalResults(1, x), Class_Enum.eDateComponent.eDay)
 
-            MC.BoldedDates = New DateTime() {New DateTime(Y, mon, day)}
+            BoldDates.Add(New DateTime(Y, mon, day))
 
         Next x
+        MC.BoldedDates = BoldDates.ToArray()
     End Sub
 End Class
