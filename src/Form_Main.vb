@@ -74,6 +74,9 @@ Public Class Form_Main
         Dim mGender As Integer
 
         Button_Compute.Enabled = False
+        ' Mono keeps the Today results, shown modeless, disabled under this modal form, so they
+        ' are disposed and a new results form opens.
+        Form_Results.Dispose()
         Form_Results.Visible = False
         Form_Results.TextBox_Summary.Text = ""
         ' This lets the disabled button and hidden results form repaint before the computation
