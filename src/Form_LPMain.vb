@@ -81,11 +81,12 @@ Public Class Form_LPMain
     End Sub
 
     Private Sub Button_Compute_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button_Compute.Click
+        ' A year is chosen within a chosen period; until then Compute does nothing.
+        If List_YearPeriod.SelectedIndex = -1 Then Exit Sub
         ' Mono keeps the Today results, shown modeless, disabled under this modal form, so they
         ' are disposed and a new results form opens.
         Form_Results.Dispose()
-        ' Needs both a period and a year selected. The year text is converted with CDbl, so it
-        ' must be numeric.
+        ' The year text is converted with CDbl, so it must be numeric.
         LPEngine.Compute_Luck_YearlyLuck(PersonEngine, _
                                         PersonEngine.Get_LuckPillar_Parameter(List_LuckPeriod.SelectedIndex + 1, Class_Enum.eLuckPillarParameterType.Heavenly), _
                                         PersonEngine.Get_LuckPillar_Parameter(List_LuckPeriod.SelectedIndex + 1, Class_Enum.eLuckPillarParameterType.Earthly), _

@@ -100,6 +100,8 @@ Public Class Test_Analysis
         Assert.Equal("6 壬寅", f.List_LuckPeriod.Items(0))
         f.List_LuckPeriod.SelectedIndex = 1
         Assert.Equal(New Object() {"1993", "1994", "1995", "1996", "1997", "1998", "1999", "2000", "2001", "2002"}, f.List_YearPeriod.Items.Cast(Of Object).ToArray())
+        ' Compute waits for a year.
+        f.Button_Compute.PerformClick()
 
         LP.Compute_Luck_YearlyLuck(Test_Chart.Chart("01/15/1977", "15:40:00", 1), 10, 4, 1999)
         Assert.Contains("---= Luck Pillar and Year 1999 =---", LP.GetResult_LuckPillarAnalysis())
