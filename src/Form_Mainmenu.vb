@@ -32,17 +32,19 @@ Public Class Form_Mainmenu
         'Read the names from shared namelist
         If NameList_Read(namelist, List_NameList) = True Then
             Call TodayList_Read(mTodayList)
+        End If
+        ' Nothing is shown while the name list lacks the day's person.
+        If Namelist_GetCorrespondingIndex_from_mList(namelist, mTodayList(1, 1)) <> -1 Then
             ' mTodayList(1, 1) picks both the highlighted name and the index handed to compute.
             Call Namelist_Hightlight(List_NameList, mTodayList(1, 1))
             obj_1JustaDay.compute(mDate, namelist, Namelist_GetCorrespondingIndex_from_mList(namelist, mTodayList(1, 1)))
-            ' The cursor is reset only on this path; when NameList_Read returns False it stays a
-            ' wait cursor.
             Cursor.Current = Cursors.Default
             Form_Results.mCalledfromModule = Form_Calendar.eDialogCalled.e01_TodayDate
             Form_Results.TextBox_Summary.Text = obj_1JustaDay.GetAnalysisResult()
             Form_Results.Show()
             Form_Results.BringToFront()
         End If
+        Cursor.Current = Cursors.Default
 
     End Sub
 
@@ -64,12 +66,14 @@ Public Class Form_Mainmenu
         Dim mBinary10kCalendarModule As Class_Binary10kCalendarModule
         mBinary10kCalendarModule = New Class_Binary10kCalendarModule
 
-        ' Append is False, so every start replaces namelist.txt with this single sample line.
-        Dim sw As System.IO.StreamWriter = New System.IO.StreamWriter("\My Documents\PriroFen\namelist.txt", False)
-        Dim strline As String
-        strline = "[Sample Person] 01/15/1977 15:40:00 0"
-        sw.Write(strline)
-        sw.Close()
+        ' The first start writes the sample line; later starts keep the saved names.
+        If Not System.IO.File.Exists("\My Documents\PriroFen\namelist.txt") Then
+            Dim sw As System.IO.StreamWriter = New System.IO.StreamWriter("\My Documents\PriroFen\namelist.txt", False)
+            Dim strline As String
+            strline = "[Sample Person] 01/15/1977 15:40:00 0"
+            sw.Write(strline)
+            sw.Close()
+        End If
 
         If mBinary10kCalendarModule.isExists("\My Documents\PriroFen\binary.dat") = False Then
         End If

@@ -9,11 +9,19 @@ Public Class Test_NameList
     End Sub
 
     <Fact>
-    Public Sub MainMenu_WritesTheSampleNameListOnStart()
+    Public Sub MainMenu_WritesTheSampleNameListOnTheFirstStartOnly()
         Dim f As New Form_Mainmenu
-        WriteNameList("[Somebody] 1/1/1990 12:00:00 1")
+        System.IO.File.Delete(PPC_NAMELIST_PATHNAME)
         f.Show()
         Assert.Equal("[Sample Person] 01/15/1977 15:40:00 0", System.IO.File.ReadAllText(PPC_NAMELIST_PATHNAME))
+        f.Dispose()
+
+        f = New Form_Mainmenu
+        WriteNameList("[Somebody] 1/1/1990 12:00:00 1")
+        f.Show()
+        Assert.Equal("[Somebody] 1/1/1990 12:00:00 1", System.IO.File.ReadAllText(PPC_NAMELIST_PATHNAME))
+        ' Today passes over a day's person that is no longer in the list.
+        f.ComputeJustaDay("12/30/1999")
         f.Dispose()
     End Sub
 
