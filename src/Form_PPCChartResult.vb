@@ -381,10 +381,9 @@ Public Class Form_PPCChartResult
         TenYr_Age_Values_3.Text = (EngineUsed.Get_LuckPillar_Parameter(0, Class_Enum.eLuckPillarParameterType.StartingAge) + 20).ToString("##")
         TenYr_Age_Values_2.Text = (EngineUsed.Get_LuckPillar_Parameter(0, Class_Enum.eLuckPillarParameterType.StartingAge) + 10).ToString("##")
 
-        ' A starting age of 0 leaves this box blank, because the "##" format prints no digit for
-        ' zero. Every other box adds a multiple of 10 to the same value. With a starting age of 3,
-        ' boxes 1 to 9 read 3, 13, 23 and so on up to 83.
-        TenYr_Age_Values_1.Text = (EngineUsed.Get_LuckPillar_Parameter(0, Class_Enum.eLuckPillarParameterType.StartingAge) + 00).ToString("##")
+        ' "#0" prints a starting age of 0 as "0". Every other box adds a multiple of 10 to the same
+        ' value. With a starting age of 3, boxes 1 to 9 read 3, 13, 23 and so on up to 83.
+        TenYr_Age_Values_1.Text = (EngineUsed.Get_LuckPillar_Parameter(0, Class_Enum.eLuckPillarParameterType.StartingAge) + 00).ToString("#0")
 
     End Sub
 

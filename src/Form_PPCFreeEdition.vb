@@ -165,8 +165,8 @@ Public Class Form_PPCFreeEdition
         End If
 
 
-        ' The string is converted to Date using the current culture's date order.
-        bday = ComboBox_Month.SelectedItem & "/" & ComboBox_Day.SelectedItem & "/" & ComboBox_Year.SelectedItem
+        ' The date is built from its parts, so the culture's date order does not matter.
+        bday = New Date(ComboBox_Year.SelectedItem, ComboBox_Month.SelectedItem, ComboBox_Day.SelectedItem)
         timesession = CStr(ComboBox_Time.SelectedItem)
         ' This keeps the first two characters of the label and appends "30", for example
         ' "1300-1459 Goat" becomes "1330". Labels must start with the HHMM start time.

@@ -139,7 +139,7 @@ Module Module_Common
 
         'Now get YYYY
         'Year Part
-        TmpDate = Mid(InputDate, Pos + 1, Len(InputDate))
+        TmpDate = Mid(InputDate, InStr(1, InputDate, "/", CompareMethod.Text) + 1, Len(InputDate))
         Pos = InStr(1, TmpDate, "/", CompareMethod.Text)
         TmpDate = Mid(TmpDate, Pos + 1, Len(TmpDate))
         getDateComponentStr = TmpDate

@@ -35,6 +35,20 @@ Public Class Test_Chart
         f.ComboBox_Year.SelectedIndex = 2024 - 1912
         f.ComboBox_Month.SelectedIndex = 1
         Assert.Equal(29, f.ComboBox_Day.Items.Count)
+
+        ' Compute reads 13 February 2024 right where the day comes first.
+        Dim Culture As System.Globalization.CultureInfo = System.Threading.Thread.CurrentThread.CurrentCulture
+        Dim r As Form_PPCChartResult = Global.PriroFen.My.MyProject.Forms.Form_PPCChartResult
+        AddHandler r.Shown, Sub() r.Close()
+        System.Threading.Thread.CurrentThread.CurrentCulture = New System.Globalization.CultureInfo("en-GB")
+        Try
+            f.ComboBox_Day.SelectedIndex = 12
+            f.Button_PPC_Compute.PerformClick()
+            Assert.StartsWith("DOB: 13/02/2024, ", r.Label_DOB.Text)
+        Finally
+            System.Threading.Thread.CurrentThread.CurrentCulture = Culture
+            r.Dispose()
+        End Try
         f.Close()
     End Sub
 
@@ -126,6 +140,11 @@ Public Class Test_Chart
         Assert.Equal(3, Chart("2/4/2000", "1200", 1).Element(7))
         ' Minor Cold 2024-01-06 (Zi to Chou), Awakening of Insects 2024-03-05 (Yin to Mao).
         Assert.Equal(New Integer() {1, 2, 3, 4}, New Integer() {Chart("1/5/2024", "1200", 1).Element(7), Chart("1/6/2024", "1200", 1).Element(7), Chart("3/4/2024", "1200", 1).Element(7), Chart("3/5/2024", "1200", 1).Element(7)})
+    End Sub
+
+    <Fact>
+    Public Sub DateComponentStr_TakesEachPartOfMonthDayYear()
+        Assert.Equal(New String() {"12", "5", "2023"}, New String() {getDateComponentStr("12/5/2023", Module_Common.eDateComponent.eMonth), getDateComponentStr("12/5/2023", Module_Common.eDateComponent.eDay), getDateComponentStr("12/5/2023", Module_Common.eDateComponent.eYear)})
     End Sub
 
     <Fact>
