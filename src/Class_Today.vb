@@ -9,8 +9,8 @@ Public Class Class_Today
     ''' </summary>
     Public Sub compute(ByVal Datetocheck As String, ByVal mNameList As List_Class, ByVal NamelistIndex As Integer)
         Dim objdeities As Class_Deities12
+        Dim DateEngine As New Engine
         Dim PersonEngine As New Engine
-        Dim detailanalysis As New Engine
         Dim objcomb As Class_Combination
 
         objdeities = New Class_Deities12
@@ -20,15 +20,15 @@ Public Class Class_Today
 
 
         ' The checked date is always charted at a fixed noon time.
-        PersonEngine.Init(Datetocheck, "12:00:00", 1)
+        DateEngine.Init(Datetocheck, "12:00:00", 1)
+        DateEngine.compute()
+
+
+        PersonEngine.Init(mNameList(3, NamelistIndex), mNameList(4, NamelistIndex), mNameList(5, NamelistIndex))
         PersonEngine.compute()
 
-
-        detailanalysis.Init(mNameList(3, NamelistIndex), mNameList(4, NamelistIndex), mNameList(5, NamelistIndex))
-        detailanalysis.compute()
-
         mAnalysisStr = mAnalysisStr + "---== " + Datetocheck + " =---" + vbNewLine
-        mAnalysisStr = mAnalysisStr + Module_Shared.Display4PChart(PersonEngine, Class_Enum.eChartType.eType_C) + vbNewLine
+        mAnalysisStr = mAnalysisStr + Module_Shared.Display4PChart(DateEngine, Class_Enum.eChartType.eType_C) + vbNewLine
         mAnalysisStr = mAnalysisStr + "Today's Deity: " + objdeities.ComputeADay(Datetocheck)
         mAnalysisStr = mAnalysisStr + vbNewLine
 
@@ -36,7 +36,7 @@ Public Class Class_Today
 
         ' The two tips appear only on a True result; otherwise the tips section holds just its
         ' header and end line.
-        If objcomb.Three_Persecuting_Clashes_2Combo(Class_Enum.ePunishmentType.Self_punishment, detailanalysis.Element(8), PersonEngine.Element(6)) Then
+        If objcomb.Three_Persecuting_Clashes_2Combo(Class_Enum.ePunishmentType.Self_punishment, PersonEngine.Element(8), DateEngine.Element(6)) Then
             mAnalysisStr = mAnalysisStr + "a. Please be extra careful today!" + vbNewLine
             mAnalysisStr = mAnalysisStr + "b. Try not to make any deal/contract/promises today!" + vbNewLine
         End If
