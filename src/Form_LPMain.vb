@@ -8,9 +8,8 @@ Public Class Form_LPMain
 
     Public Sub New()
         InitializeComponent()
-        ' Retrieve Years is wired at runtime to Button_Compute_Click, a different handler from
-        ' Button_Compute_Click_1.
-        AddHandler Button_RetrieveYears.Click, AddressOf Button_Compute_Click
+        ' Retrieve Years is wired at runtime to its handler.
+        AddHandler Button_RetrieveYears.Click, AddressOf Button_RetrieveYears_Click
     End Sub
 
     Private Sub Form_LPMain_Load(ByVal sender As System.Object, _
@@ -48,7 +47,7 @@ Public Class Form_LPMain
     ''' Retrieve Years: the chosen person's luck periods, with their ages and characters, and the
     ''' ten years each covers in row period of mYearList.
     ''' </summary>
-    Private Sub Button_Compute_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button_RetrieveYears_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
         Dim iNameIndex As Integer
         Dim iSex As Integer
         Dim Period, i As Integer
@@ -80,7 +79,7 @@ Public Class Form_LPMain
         SetVisiblityofDialogs(True)
     End Sub
 
-    Private Sub Button_Compute_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button_Compute.Click
+    Private Sub Button_Compute_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button_Compute.Click
         ' A year is chosen within a chosen period; until then Compute does nothing.
         If List_YearPeriod.SelectedIndex = -1 Then Exit Sub
         ' Mono keeps the Today results, shown modeless, disabled under this modal form, so they
