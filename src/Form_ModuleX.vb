@@ -35,7 +35,7 @@ Public Class Form_ModuleX
 
     End Sub
 
-    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button_Compute.Click
+    Private Sub Button_Compute_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button_Compute.Click
 
         '// Check at least 1 st for comparison
         Dim DateCheckClassEngine As New Basic_DateCheckClash_Class
@@ -118,8 +118,6 @@ Public Class Form_ModuleX
 
             mResultsList = reFormat_to_List(DateCheckClassEngine.Get_Basic_DateCheckClass_Result_inlineformat())
         End With
-
-        Form_ResultsCalendar.FillBoldDates(mResultsList)
 
         Form_ResultsCalendar.FillBoldDates(mResultsList)
         Form_ResultsCalendar.Label_DeityMeaning.Text = _
