@@ -4,7 +4,6 @@
 ''' </summary>
 Public Class Class_Enum
 
-    ' BornInFavourableSeason tests the day stem against Wood to Water and then 6 to 10 in pairs.
     Public Enum eElementNatureType
         NoElement = 0
         Wood = 1

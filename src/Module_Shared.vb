@@ -545,11 +545,11 @@ Module Module_Shared
     End Function
 
     ''' <summary>
-    ''' Months are tested in groups of three. A month outside 1 to 12, or an element no branch tests
-    ''' for, falls through and returns False.
+    ''' The day master is a stem, 1 to 10, tested in pairs. Months are tested in groups of three. A
+    ''' month outside 1 to 12, or a stem outside 1 to 10, falls through and returns False.
     ''' </summary>
-    Public Function BornInFavourableSeason(ByVal DayMasterValue As eElementNatureType, ByVal BirthMonth As Integer) As Boolean
-        If DayMasterValue = eElementNatureType.Wood Or DayMasterValue = eElementNatureType.Fire Then
+    Public Function BornInFavourableSeason(ByVal DayMasterValue As Integer, ByVal BirthMonth As Integer) As Boolean
+        If DayMasterValue = 1 Or DayMasterValue = 2 Then
 
             If BirthMonth = 12 Or BirthMonth = 1 Or BirthMonth = 2 Then Return True
             If BirthMonth = 3 Or BirthMonth = 4 Or BirthMonth = 5 Then Return True
@@ -558,7 +558,7 @@ Module Module_Shared
 
         End If
 
-        If DayMasterValue = eElementNatureType.Earth Or DayMasterValue = eElementNatureType.Metal Then
+        If DayMasterValue = 3 Or DayMasterValue = 4 Then
 
             If BirthMonth = 12 Or BirthMonth = 1 Or BirthMonth = 2 Then Return False
             If BirthMonth = 3 Or BirthMonth = 4 Or BirthMonth = 5 Then Return True
@@ -567,7 +567,7 @@ Module Module_Shared
 
         End If
 
-        If DayMasterValue = eElementNatureType.Water Or DayMasterValue = 6 Then
+        If DayMasterValue = 5 Or DayMasterValue = 6 Then
 
             If BirthMonth = 12 Or BirthMonth = 1 Or BirthMonth = 2 Then Return False
             If BirthMonth = 3 Or BirthMonth = 4 Or BirthMonth = 5 Then Return False
