@@ -17,9 +17,7 @@ Public Class Class_TotalClash
     Private FrametoCheck As Class_Enum.eElementNatureType
 
     Public Function GetAnalysisResult() As String
-        Dim objString As String
-        objString = AnalysisOutputStr
-        Return objString
+        Return AnalysisOutputStr
     End Function
 
 

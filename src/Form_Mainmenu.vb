@@ -62,7 +62,6 @@ Public Class Form_Mainmenu
     End Sub
 
     Private Sub Form_Mainmenu_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
-        Dim folderpath As String = ""
         Dim mBinary10kCalendarModule As Class_Binary10kCalendarModule
         mBinary10kCalendarModule = New Class_Binary10kCalendarModule
 

@@ -398,12 +398,10 @@ Module Module_Shared
     ''' </summary>
     Public Function getLastday(ByVal dateStr As String) As Integer
         Dim tempdatestr As String
-        Dim pointer As Integer
         Dim mth As Integer, result As Integer
 
         result = 0
         mth = Month(dateStr)
-        tempdatestr = dateStr
         tempdatestr = getDateComponent(dateStr, eDateComponent.eMonth) & "/" & _
         "01" & "/" & getDateComponent(dateStr, eDateComponent.eYear)
         ' DateAdd returns a Date that is stored back into a string and then reparsed as
@@ -1065,7 +1063,7 @@ Module Module_Shared
 
         Dim InputElementString As String = ""
 
-        Dim N1, n2 As Integer
+        Dim n2 As Integer
 
         ' Element(1) to Element(4) hold the four stems and Element(5) to Element(8) the four
         ' branches. The H type prints their numbers with an "H" or "E" prefix, and the C type
@@ -1172,7 +1170,6 @@ Module Module_Shared
 
 
     Public Function DisplayInformation() As String
-        Dim tempClass As New Class_Basic_Element
         Dim InputElementString As String
         ' Display Information
         InputElementString = vbCrLf & "---=== Information ===---" & vbCrLf
@@ -1281,25 +1278,20 @@ Module Module_Shared
         Dim CheckBully As Boolean
         Dim CheckDestruction As Boolean
         Dim CheckDestruction_6 As Boolean
-        Dim CheckDestruction_3 As Boolean
         Dim CheckSelf As Boolean
         Dim CheckUncivilized As Boolean
         Dim CheckUngrateful As Boolean
         Dim Check_H_Bool As Boolean
         Dim Check_E_Bool As Boolean
-        Dim Clash_Char_Bool As Boolean
 
         result = False
 
         CheckBully = False
         CheckDestruction = False
         CheckDestruction_6 = False
-        CheckDestruction_3 = False
         CheckSelf = False
         CheckUncivilized = False
         CheckUngrateful = False
-
-        Clash_Char_Bool = False
 
         ' Both stems must be known before the heavenly clash is tested.
         If Person_H_Element = -1 Or Date_H_Element = -1 Then
@@ -1441,8 +1433,6 @@ Module Module_Shared
     ' Find out the day count between the given date and the month marker
     Public Function FindDaysFromSeasonMarker(ByVal Date_String As String, ByVal Fwdcycle As Integer) As Integer
 
-        Dim tempengine As New Engine
-
         ' Absolute day count between the date and the marker found in direction Fwdcycle, so the
         ' sign of the direction never shows in the result. Example: a marker on Mar 5 and a date
         ' of Mar 10 give 5 either way.
@@ -1452,7 +1442,6 @@ Module Module_Shared
 
     ' Find out the day count between the given date and the start of the present season
     Public Function FindDaysFromStartSeasonMarker(ByVal Date_String As String) As Integer
-        Dim tempengine As New Engine
 
         ' Always searches backwards, so this is the number of days since the current calendar
         ' month began. It is 0 when the date itself is the first day.
@@ -1539,10 +1528,8 @@ Module Module_Shared
     ''' Get_HiddenStem.
     ''' </summary>
     Public Function Get_HiddenElement(ByVal HybridEngine As Engine, ByVal ElementNumber As Integer, ByVal HiddenElementNumber As Integer) As Integer
-        Dim tempList As New List_Class
-        Dim tempresult As Integer = -1
+        Dim tempList As List_Class
 
-        tempList.Re_Initialize()
         tempList = Get_HiddenStem(HybridEngine.Element(ElementNumber))
         Return CInt(tempList(1, HiddenElementNumber))
 
