@@ -33,11 +33,11 @@ Public Class Class_Basic_Element
         CurrentIndex = 1 'Assume we never use index 0 , only 1 to 8
         CurrentHiddenIndex = 1
 
-        For Loopi = 1 To 8
+        For Loopi = 1 To MAX_ELEMENT_DATA_ASSUME
             mChart4PElementNature(Loopi) = -1
         Next Loopi
 
-        For Loopi = 1 To 12
+        For Loopi = 1 To MAX_HIDDEN_ELEMENT_ASSUME
             mChart4OriginalHiddenElement(Loopi) = -1
         Next Loopi
 
@@ -61,7 +61,7 @@ Public Class Class_Basic_Element
     End Function
 
     Public Function Element_Chinese(ByVal Index As Integer) As String
-        If Index < 1 Or Index > 8 Then
+        If Index < 1 Or Index > MAX_ELEMENT_DATA_ASSUME Then
             Element_Chinese = ""
             Exit Function
         End If
@@ -77,7 +77,7 @@ Public Class Class_Basic_Element
 
 
     Public Function Element_HanYuPinYin(ByVal Index As Integer) As String
-        If Index < 1 Or Index > 8 Then
+        If Index < 1 Or Index > MAX_ELEMENT_DATA_ASSUME Then
             Element_HanYuPinYin = ""
             Exit Function
         End If
@@ -95,7 +95,7 @@ Public Class Class_Basic_Element
     ''' </summary>
     Public Sub AddElement(ByVal value As Integer)
 
-        If CurrentIndex <= 8 Then
+        If CurrentIndex <= MAX_ELEMENT_DATA_ASSUME Then
             mChart4OriginalP_HEfmt(CurrentIndex) = value
             CurrentIndex = CurrentIndex + 1
         End If
@@ -119,7 +119,7 @@ Public Class Class_Basic_Element
     ''' CInt raises an exception if the text is not numeric. Values past the twelfth are ignored.
     ''' </summary>
     Public Sub AddHiddenElement(ByVal value As String)
-        If CurrentHiddenIndex <= 12 Then
+        If CurrentHiddenIndex <= MAX_HIDDEN_ELEMENT_ASSUME Then
             mChart4OriginalHiddenElement(CurrentHiddenIndex) = CInt(value)
             CurrentHiddenIndex = CurrentHiddenIndex + 1
         End If
