@@ -66,15 +66,15 @@ Public Class Form_Mainmenu
         mBinary10kCalendarModule = New Class_Binary10kCalendarModule
 
         ' The first start writes the sample line; later starts keep the saved names.
-        If Not System.IO.File.Exists("\My Documents\PriroFen\namelist.txt") Then
-            Dim sw As System.IO.StreamWriter = New System.IO.StreamWriter("\My Documents\PriroFen\namelist.txt", False)
+        If Not System.IO.File.Exists(PPC_NAMELIST_PATHNAME) Then
+            Dim sw As System.IO.StreamWriter = New System.IO.StreamWriter(PPC_NAMELIST_PATHNAME, False)
             Dim strline As String
             strline = "[Sample Person] 01/15/1977 15:40:00 0"
             sw.Write(strline)
             sw.Close()
         End If
 
-        If mBinary10kCalendarModule.isExists("\My Documents\PriroFen\binary.dat") = False Then
+        If mBinary10kCalendarModule.isExists(PPC_Binary10kData_File_Path) = False Then
         End If
     End Sub
 

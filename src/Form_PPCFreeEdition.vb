@@ -10,7 +10,7 @@ Public Class Form_PPCFreeEdition
         Dim i As Double = 0
         Dim myClass_Binary10kCalendarModule As Class_Binary10kCalendarModule
         myClass_Binary10kCalendarModule = New Class_Binary10kCalendarModule
-        If myClass_Binary10kCalendarModule.isExists("\My Documents\PriroFen\binary.dat") = False Then
+        If myClass_Binary10kCalendarModule.isExists(PPC_Binary10kData_File_Path) = False Then
             Me.Close()
         End If
 
