@@ -50,8 +50,8 @@ Public Class Form_Main
             ' The compare ignores case, and the loop never exits early, so the last matching name
             ' wins.
             If StrComp(List_NameList.Text, mNameList(2, j), CompareMethod.Text) = 0 Then
-                DOB.Text = mNameList(3, j).ToString
-                TOB.Text = mNameList(4, j).ToString
+                DOB.Text = mNameList(3, j)
+                TOB.Text = mNameList(4, j)
                 List_GenderList.SelectedIndex = Val(mNameList(5, j))
             End If
         Next

@@ -78,8 +78,8 @@ Public Class Form_ModuleX
             Else
                 iSex = -1
             End If
-            .Init(CStr(mNameList(3, iNameIndex)), _
-                    CStr(mNameList(4, iNameIndex)), _
+            .Init(mNameList(3, iNameIndex), _
+                    mNameList(4, iNameIndex), _
                     iSex)
 
             ' The boxes run left to right as hour, day, month, year, with stems on the top row
@@ -144,8 +144,8 @@ Public Class Form_ModuleX
             iSex = -1
         End If
 
-        PersonEngine.Init(CStr(mNameList(3, iNameIndex)), _
-                            CStr(mNameList(4, iNameIndex)), _
+        PersonEngine.Init(mNameList(3, iNameIndex), _
+                            mNameList(4, iNameIndex), _
                             iSex)
         PersonEngine.compute()
 

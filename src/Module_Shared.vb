@@ -1048,7 +1048,7 @@ Module Module_Shared
         Dim list_index_no As Integer = -1
 
         For pointer = 1 To mlist.GetArrayCount(2)
-            If StrComp((mlist(2, pointer)), NametoSearch, CompareMethod.Text) = 0 Then
+            If StrComp(mlist(2, pointer), NametoSearch, CompareMethod.Text) = 0 Then
                 Return pointer
             End If
         Next pointer
