@@ -2,7 +2,7 @@
 <Assembly: CollectionBehavior(DisableTestParallelization:=True)>
 
 ''' <summary>
-''' The free edition's jobs and the chart rules of ../shared/DOMAIN.md.
+''' The free edition's chart screen, and the chart rules it rests on.
 ''' </summary>
 Public Class Test_Chart
 
