@@ -7,7 +7,7 @@ Partial Public Class Engine
     Public mGender As Integer
 
     '(1) for character male sex
-    '(0) for character female sex
+    '(-1) for character female sex
 
 
     '====================================================================
