@@ -325,7 +325,7 @@ Module Module_Shared
         ' same way as the first two.
         datestr = InputDate & "/"
         For pointer = 1 To 3
-            Dim loc As Integer = InStr(1, datestr, "/", 1)
+            Dim loc As Integer = InStr(1, datestr, "/", CompareMethod.Text)
             If pointer = period Then
                 datestr = Mid(datestr, 1, loc - 1)
                 ' A two-digit year is widened, and only a leading "0" maps to 20xx. For example,
@@ -377,7 +377,7 @@ Module Module_Shared
             For pointer = 1 To 2
                 ' Each part is cut up to the next ":". The minute is read only up to a second ":",
                 ' so a seconds part must follow, as in "13:45:00", which gives minute 45.
-                loc = InStr(1, timestr, ":", 1)
+                loc = InStr(1, timestr, ":", CompareMethod.Text)
                 If pointer = period Then dateval = Val(Mid(timestr, 1, loc - 1))
                 timestr = Mid(timestr, loc + 1, Len(timestr))
             Next
