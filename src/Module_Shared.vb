@@ -756,7 +756,7 @@ Module Module_Shared
             Return True
         End If
 
-        Return Ans
+        Return ans
 
     End Function
     ''' <summary>
@@ -805,7 +805,7 @@ Module Module_Shared
             End If
         End If
 
-        Return Ans
+        Return ans
 
     End Function
 
