@@ -1375,7 +1375,7 @@ Module Module_Shared
         Dim StartDate As Date
         Dim mod10kcal As New Class_Binary10kCalendarModule
 
-        Dim i As New Class_Binary10kCalendarModule.DataRecord
+        Dim record As New Class_Binary10kCalendarModule.DataRecord
 
         StartDate = CDate(Date_String)
 
@@ -1394,8 +1394,8 @@ Module Module_Shared
 
         ' mthA is set only if the start date has a record. Otherwise it stays 0 and the loop
         ' searches for a monthB of 0.
-        If mod10kcal.ReadRecord(StartDate, i) = True Then
-            mthA = i.monthB + Fwdcycle
+        If mod10kcal.ReadRecord(StartDate, record) = True Then
+            mthA = record.monthB + Fwdcycle
             ' Stepping back from month 1 gives 0 and forward from month 12 gives 13. They are
             ' mapped to 12 and 1 so they can match a record's monthB.
             If mthA = 0 Then
@@ -1410,8 +1410,8 @@ Module Module_Shared
         ' data must therefore cover every date stepped through until the target month is reached.
         Do
             StartDate = StartDate.AddDays(Fwdcycle)
-            If mod10kcal.ReadRecord(StartDate, i) = True Then
-                mthB = i.monthB
+            If mod10kcal.ReadRecord(StartDate, record) = True Then
+                mthB = record.monthB
                 If mthB = mthA Then
                     ' Walking backwards stops one day inside the previous month. Adding a day
                     ' moves the result onto the first day of the month being measured from.
